@@ -965,3 +965,26 @@ Public Class testDataSet
         End Property
     End Class
 End Class
+
+Namespace testDataSetTableAdapters
+
+    '''<summary>
+    '''Fills T_Pokopen from account.mdb.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Partial Public Class T_PokopenTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Public Property ClearBeforeFill() As Boolean
+        
+        Public Overridable Function Fill(ByVal dataTable As testDataSet.T_PokopenDataTable) As Integer
+            Using connection As New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=account.mdb")
+                Dim adapter As New Global.System.Data.OleDb.OleDbDataAdapter("SELECT * FROM T_Pokopen", connection)
+                If (Me.ClearBeforeFill = true) Then
+                    dataTable.Clear
+                End If
+                Return adapter.Fill(dataTable)
+            End Using
+        End Function
+    End Class
+End Namespace

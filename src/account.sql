@@ -1,0 +1,16 @@
+CREATE TABLE T_Pokopen (
+    acount INTEGER PRIMARY KEY AUTOINCREMENT,
+    select_txt TEXT,
+    PAGE VARCHAR(50),
+    URL VARCHAR(255),
+    H_txt TEXT,
+    F_txt TEXT,
+    Title TEXT,
+    MyURL VARCHAR(255),
+    S_txt VARCHAR(50),
+    MyID VARCHAR(50),
+    MyPW VARCHAR(20),
+    MyURL2 VARCHAR(255),
+    MyURL3 VARCHAR(255),
+    activ_flg BOOLEAN NOT NULL DEFAULT FALSE
+);
