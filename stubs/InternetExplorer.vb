@@ -14,7 +14,7 @@ Public Class InternetExplorer
     Friend Shared ReadOnly OpenWindows As New List(Of InternetExplorer)
 
     Public Property Visible As Boolean
-    Public ReadOnly Property Busy As Boolean = False
+    Public ReadOnly Property Busy As Boolean
     Public ReadOnly Property ReadyState As Integer = 4
     Public Property Document As HTMLDocument
 
