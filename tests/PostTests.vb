@@ -8,8 +8,8 @@ Public Class PostTests
         String.Join(vbCrLf, "Header", "", "Quoted page", "http://quoted.invalid/", "", "quoted text", "", "Footer")
 
     ' Marks account 1 active as the right-click script does, opens the quoter window and presses
-    ' Update!; returns what was printed.
-    Private Function Post(Optional ByVal trackback As String = "", Optional ByRef closed As Boolean = False) As String
+    ' Update!; checks the message shown, if any, and that the window closed; returns what was printed.
+    Private Function Post(Optional ByVal trackback As String = "", Optional ByVal message As String = Nothing) As String
         MarkActive(1, "quoted text", "http://quoted.invalid/", "Quoted page")
         Dim printed As New StringWriter()
         Dim standardOutput As TextWriter = Console.Out
@@ -18,15 +18,8 @@ Public Class PostTests
             Using window As New quoter()
                 window.Show()
                 window.TextBox4.Text = trackback
-                Dim failure As String = WhileOpen(Sub()
-                                                      Try
-                                                          window.Button1.PerformClick()
-                                                      Catch ex As ArgumentException
-                                                          ' Marshal.ReleaseComObject refuses the stand-in: there is no COM here.
-                                                      End Try
-                                                  End Sub, AddressOf MessageText)
-                Assert.Null(failure)
-                closed = window.IsDisposed
+                Assert.Equal(message, WhileOpen(AddressOf window.Button1.PerformClick, AddressOf MessageText))
+                Assert.True(window.IsDisposed)
             End Using
         Finally
             Console.SetOut(standardOutput)
@@ -62,10 +55,15 @@ Public Class PostTests
     End Sub
 
     <Fact>
+    Public Sub A_page_without_the_service_form_gets_the_failure_message()
+        FreshDatabase("Livedoor")
+        Execute("UPDATE T_Pokopen SET MyURL = ?", PageUrl("yahoo"))
+        Post(message:="更新失敗しました。設定情報を再確認してください。")
+    End Sub
+
+    <Fact>
     Public Sub An_unknown_service_posts_nothing_and_the_window_closes()
         FreshDatabase("Nowhere")
-        Dim closed As Boolean
-        Assert.Equal("", Post(closed:=closed))
-        Assert.True(closed)
+        Assert.Equal("", Post())
     End Sub
 End Class
