@@ -79,9 +79,9 @@ Public Class Form1
                                 MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
         End Select
-        ' The database path is relative, so it depends on the current directory.
+        ' The database sits in the startup folder, whatever the current directory.
         Using conn2 As OleDbConnection _
-            = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=account.mdb")
+            = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str_MyLocation & "\account.mdb")
 
             Dim command2 As OleDbCommand = conn2.CreateCommand()
             command2.CommandText = "INSERT INTO T_pokopen " _
@@ -154,11 +154,11 @@ Public Class Form1
             Exit Sub
         End If
         Using conn2 As OleDbConnection _
-            = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=account.mdb")
+            = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str_MyLocation & "\account.mdb")
             Dim command2 As OleDbCommand = conn2.CreateCommand()
 
             'まずはhtmlファイルを削除
-            Dim strHtml As String = AcountTextBox.Text & ".html"
+            Dim strHtml As String = str_MyLocation & "\" & AcountTextBox.Text & ".html"
             ' File.Delete does not throw when the file is missing.
             System.IO.File.Delete(strHtml)
 
@@ -264,7 +264,7 @@ Public Class Form1
 
         End If
         Using conn2 As OleDbConnection _
-                   = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=account.mdb")
+                   = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & str_MyLocation & "\account.mdb")
             Dim command2 As OleDbCommand = conn2.CreateCommand()
 
             command2.CommandText = "UPDATE T_pokopen SET PAGE = ?, MyURL = ?, S_txt = ?, H_txt = ?, " _
@@ -344,9 +344,9 @@ Public Class Form1
     Private Function CreateHtml(ByRef Filenum As String) As Boolean
         Try
             ' Code page 932 writes the Japanese text in the script as Shift JIS. False overwrites
-            ' any existing file. The name is relative, so the file is written to the current
-            ' directory.
-            Dim sw As New StreamWriter(Filenum & ".html", _
+            ' any existing file. The file is written to the startup folder, where the registered
+            ' path points.
+            Dim sw As New StreamWriter(str_MyLocation & "\" & Filenum & ".html", _
                                    False, System.Text.Encoding.GetEncoding(932)) '「Shift JIS」 = コード番号 932
             Dim strwork As String
             strwork = "<SCRIPT LANGUAGE=""VBScript"">" & vbCrLf

@@ -113,16 +113,16 @@ Public Class quoter
 				' S_txt fills the title box, H_txt the header box and F_txt the footer box. The
 				' posting functions read these boxes again, so user edits made after loading are
 				' what gets posted.
-				TextBox1.Text = rs.Item("S_txt")
-				TextBox2.Text = rs.Item("H_txt")
-				TextBox3.Text = rs.Item("F_txt")
-				str_inyo = rs("select_txt")
-				str_intitle = rs("Title")
-				str_inURL = rs("URL")
-				str_MyURL = rs.Item("MyURL")
-				str_MyID = rs.Item("MyID")
-				str_MyPW = rs.Item("MyPW")
-				str_provider = rs.Item("PAGE")
+				TextBox1.Text = rs.Item("S_txt").ToString()
+				TextBox2.Text = rs.Item("H_txt").ToString()
+				TextBox3.Text = rs.Item("F_txt").ToString()
+				str_inyo = rs("select_txt").ToString()
+				str_intitle = rs("Title").ToString()
+				str_inURL = rs("URL").ToString()
+				str_MyURL = rs.Item("MyURL").ToString()
+				str_MyID = rs.Item("MyID").ToString()
+				str_MyPW = rs.Item("MyPW").ToString()
+				str_provider = rs.Item("PAGE").ToString()
 			End While
 		End Using
 	End Sub

@@ -978,7 +978,7 @@ Namespace testDataSetTableAdapters
         Public Property ClearBeforeFill() As Boolean
         
         Public Overridable Function Fill(ByVal dataTable As testDataSet.T_PokopenDataTable) As Integer
-            Using connection As New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=account.mdb")
+            Using connection As New Global.System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Global.System.Windows.Forms.Application.StartupPath & "\account.mdb")
                 Dim adapter As New Global.System.Data.OleDb.OleDbDataAdapter("SELECT * FROM T_Pokopen", connection)
                 If (Me.ClearBeforeFill = true) Then
                     dataTable.Clear

@@ -4,8 +4,8 @@ Imports Mono.Data.Sqlite
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' The program keeps account.mdb and its scripts in its own folder, which it expects to be the
-' current directory too; under the test host that folder is the host's Application.StartupPath.
+' The program keeps account.mdb and its scripts in its own folder; under the test host that
+' folder is the host's Application.StartupPath. Each test starts with it as the current directory.
 Friend Module Harness
     Friend ReadOnly Folder As String = Application.StartupPath
     Friend Const MenuExt As String = "Software\Microsoft\Internet Explorer\MenuExt\"

@@ -36,16 +36,20 @@ Public Class SetupTests
         setup.ContextTextBox.Text = menuTitle
     End Sub
 
-    <Fact>
-    Public Sub New_registration_adds_the_row_script_and_menu_entry()
+    ' Started by the right-click script, the program's current directory is not its own folder.
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub New_registration_adds_the_row_script_and_menu_entry(ByVal startedElsewhere As Boolean)
         FreshDatabase()
+        If startedElsewhere Then Environment.CurrentDirectory = Path.GetTempPath()
         Using setup As Form1 = OpenSetup()
             Fill(setup, "Quote it")
-            setup.Button4.PerformClick()
+            Assert.Null(WhileOpen(Sub() setup.Button4.PerformClick(), AddressOf MessageText))
             Assert.Equal(1, setup.T_PokopenDataGridView.Rows.Count)
         End Using
         Assert.Equal("Livedoor|me|Quote it", String.Join("|", Rows("SELECT PAGE, MyID, MyURL2 FROM T_Pokopen WHERE acount = 1")(0)))
-        Dim script As String = File.ReadAllText("1.html", Encoding.GetEncoding(932))
+        Dim script As String = File.ReadAllText(Path.Combine(Folder, "1.html"), Encoding.GetEncoding(932))
         Assert.Contains("選択されている文字列", script)
         Assert.Contains("SET activ_flg = true WHERE acount = 1""", script)
         Using key = MenuKey("&1Quote it")

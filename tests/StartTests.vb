@@ -24,4 +24,13 @@ Public Class StartTests
                                                                      window.Controls("TextBox2").Text, window.Controls("TextBox3").Text))
         Assert.Equal("BlogQuoter|My title|My header|My footer", shown)
     End Sub
+
+    <Fact>
+    Public Sub With_quot_an_active_account_with_an_empty_column_still_opens()
+        FreshDatabase("Livedoor")
+        Execute("UPDATE T_Pokopen SET S_txt = NULL, activ_flg = true")
+        Dim shown As String = WhileOpen(Sub() BlogQuoter.My.MyApplication.Main(New String() {"quot"}), _
+                                        Function(window) String.Join("|", window.Controls("TextBox1").Text, window.Controls("TextBox2").Text))
+        Assert.Equal("|Header", shown)
+    End Sub
 End Class
