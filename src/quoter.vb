@@ -92,7 +92,7 @@ Public Class quoter
 	''' row returned wins. With no rows, the text boxes keep their designer values and the account
 	''' fields stay Nothing.
 	''' </summary>
-	Private Sub test_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub quoter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Using cn As OleDbConnection = New OleDbConnection
 			Dim cmd As OleDbCommand = New OleDbCommand
 
