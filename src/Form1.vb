@@ -291,9 +291,9 @@ Public Class Form1
                                          ByRef strScriptpath As String, _
                                          ByRef AddorDell As Boolean) As Boolean
         Dim oReg As RegistryKey
-        Dim blnHanteifuSeikei As Boolean
+        Dim blnResult As Boolean
 
-        blnHanteifuSeikei = False
+        blnResult = False
 
         ' An empty name returns False and leaves the registry alone.
         If Len(strItemname) <> 0 Then
@@ -315,10 +315,10 @@ Public Class Form1
                             .SetValue("contexts", 16)   'コンテクストメニュー(16)
                             .Close()
                         End With
-                        blnHanteifuSeikei = True
+                        blnResult = True
                     End If
                 Catch ex As Exception
-                    blnHanteifuSeikei = False
+                    blnResult = False
                 End Try
 
                 'レジストリを削除
@@ -327,15 +327,15 @@ Public Class Form1
                     Registry.CurrentUser. _
                       DeleteSubKey("Software\Microsoft\Internet Explorer\MenuExt\" & _
                                     strItemname, False)
-                    blnHanteifuSeikei = True
+                    blnResult = True
                 Catch ex As Exception
-                    blnHanteifuSeikei = False
+                    blnResult = False
                 End Try
             End If
         End If
 
 
-        Return blnHanteifuSeikei
+        Return blnResult
 
     End Function
 
