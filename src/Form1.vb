@@ -454,9 +454,8 @@ Public Class Form1
 
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        ' Late-bound through Object, so showdialog is resolved at run time.
-        Dim Dialog As Object = New VerInfoDialog
-        Dialog.showdialog(Me)
+        Dim Dialog As New VerInfoDialog
+        Dialog.ShowDialog(Me)
 
     End Sub
 

@@ -94,7 +94,7 @@ Public Class quoter
 	''' </summary>
 	Private Sub quoter_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Using cn As OleDbConnection = New OleDbConnection
-			Dim cmd As OleDbCommand = New OleDbCommand
+			Dim cmd As OleDbCommand
 
 			Dim currentFolder As String = System.Windows.Forms.Application.StartupPath
 
@@ -576,7 +576,6 @@ Public Class quoter
 		Dim blResult As Boolean = False
 		Dim ie As Object = Nothing
 		Dim targetInputElement As Object = Nothing
-		Dim targetpost As Object = Nothing
 		Try
 			ie = CreateObject("InternetExplorer.application")
 			ie.Visible = True ' IEをフラグ表示にする
